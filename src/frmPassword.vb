@@ -57,8 +57,9 @@ Public Class frmPassword
             txtPassword.SelectAll()
             txtPassword.Clear()
             ' Hiding keeps m_bPasswordGood readable through FN_bPasswordGood after the dialog
-            ' returns.
-            Me.Hide()
+            ' returns. The result hides the dialog and ends ShowDialog, which re-enables the main
+            ' window (under Mono a plain Hide leaves it disabled).
+            Me.DialogResult = DialogResult.OK
             frmMain.TabControl1.Controls.Add(frmMain.TabPage5)
             If bConnectDevice Then
                 frmMain.TabControl1.SelectedTab = frmMain.TabPage2
@@ -115,7 +116,7 @@ Public Class frmPassword
         m_bPasswordGood = False
         txtPassword.Focus()
         txtPassword.SelectAll()
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
