@@ -4,6 +4,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub Start_ShowsTheTitleTheBlockDiagramOnlyAndTheAttachedBoard()
+        Ui.Restart()
         Ui.Run(Sub()
                    Assert.Matches("^BravoRo ICR CUS Identifier Utility V\d+\.\d+\.\d+$", Main.Text)
                    Assert.Equal(New TabPage() {Main.TabPage1}, Main.TabControl1.TabPages.Cast(Of TabPage)())
@@ -16,6 +17,7 @@ Public Class StartTests
     Public Sub SelectingTheBoard_ChecksItAndHandsItsNameToTheBoardLibrary()
         Dim sDevices As String = IO.Path.Combine(Application.StartupPath, "usb-devices.txt")
         Dim sAttached As String = IO.File.ReadAllText(sDevices)
+        Ui.Restart()
         Ui.Run(Sub()
                    Dim mnuBoard = CType(Main.ToolStripMenuItem1.DropDownItems("ICR0001"), ToolStripMenuItem)
                    mnuBoard.PerformClick()

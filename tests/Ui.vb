@@ -9,6 +9,7 @@ Friend Module Ui
     Private ReadOnly m_queReplies As New Queue(Of Action(Of Form))
     Private ReadOnly m_lstShown As New List(Of String)
     Private ReadOnly m_setAnswered As New HashSet(Of Form)
+    Private m_exFailure As Exception
 
     Friend ReadOnly Property Main As frmMain
         Get
@@ -28,24 +29,56 @@ Friend Module Ui
                 m_queReplies.Enqueue(reply)
             Next
             m_lstShown.Clear()
-            Dim exFailure As Exception = Nothing
+            m_exFailure = Nothing
             m_ctlInvoker.Invoke(New MethodInvoker(
                 Sub()
                     Try
-                        If Not Main.Visible Then Main.Show()
+                        If Not Main.Visible Then
+                            Main.Show()
+                            ' The start leaves the USB Device menu open; a user's next click closes it.
+                            Main.ToolStripMenuItem1.HideDropDown()
+                        End If
                         body()
                     Catch ex As Exception
-                        exFailure = ex
+                        m_exFailure = ex
                     End Try
                 End Sub))
-            If exFailure IsNot Nothing Then Throw New Exception("Failed on the UI thread", exFailure)
+            If m_exFailure IsNot Nothing Then Throw New Exception("Failed on the UI thread", m_exFailure)
             Return New List(Of String)(m_lstShown)
         End SyncLock
     End Function
 
+    Friend Const S_SAMPLE_PART As String = "1001(ICR-SAMPLE-01)"
+
+    ''' <summary>Closes the main window (answering Yes to its question); the next Run opens a new one.</summary>
+    Friend Sub Restart()
+        Run(Sub() Main.Close(), Answer(DialogResult.Yes))
+    End Sub
+
+    ''' <summary>Chooses the attached board from the USB Device menu, as a user clicks it.</summary>
+    Friend Sub SelectBoard()
+        Main.ToolStripMenuItem1.DropDownItems("ICR0001").PerformClick()
+    End Sub
+
+    ''' <summary>Selects the board and loads a part through Load Configuration's OK.</summary>
+    Friend Function LoadPart(Optional ByVal sPart As String = S_SAMPLE_PART) As List(Of String)
+        Return Run(Sub()
+                       SelectBoard()
+                       Main.LoadConfiToolStripMenuItem.PerformClick()
+                   End Sub,
+                   Sub(frm)
+                       Dim dlg = CType(frm, frmSelectPN)
+                       dlg.cboConfigFiles.SelectedItem = sPart
+                       dlg.OK_Button.PerformClick()
+                   End Sub)
+    End Function
+
     ''' <summary>A reply that ends the dialog with this result.</summary>
     Friend Function Answer(ByVal eResult As DialogResult) As Action(Of Form)
-        Return Sub(frm) frm.DialogResult = eResult
+        Return Sub(frm)
+                   Dim btnAnswer = frm.Controls.OfType(Of Button).FirstOrDefault(Function(btn) btn.DialogResult = eResult)
+                   If btnAnswer IsNot Nothing Then btnAnswer.PerformClick() Else frm.DialogResult = eResult
+               End Sub
     End Function
 
     Private Sub Start()
@@ -53,6 +86,7 @@ Friend Module Ui
         Dim evReady As New ManualResetEvent(False)
         Dim thUi As New Thread(
             Sub()
+                AddHandler Application.ThreadException, Sub(sender, e) m_exFailure = e.Exception
                 m_ctlInvoker = New Control()
                 m_ctlInvoker.CreateControl()
                 Dim tmrDialogs As New Windows.Forms.Timer With {.Interval = 50}

@@ -124,27 +124,29 @@ Public Class ICR_CUS_PCB
 
     ''' <summary>
     ''' The monitor channels: the DAC channel each one watches, and the factor from that channel's
-    ''' voltage to the reading (the load in kOhm and the unit the screen divides by).
+    ''' voltage to the reading, set by the load on the channel and the unit the screen divides by.
     ''' </summary>
     Private Shared ReadOnly s_dicMonitor As New Dictionary(Of Integer, KeyValuePair(Of Integer, Single)) From {
-        {_ADC_GET_CH.V_MPD, Watch(_DAC_SET_CH.MPD, 10 / 2.0F)},
-        {_ADC_GET_CH.I_TMON, Watch(_DAC_SET_CH.TMON, 10 / 10.0F)},
-        {_ADC_GET_CH.I_VOA1, Watch(_DAC_SET_CH.VOA1, 10 / 0.1F)},
-        {_ADC_GET_CH.I_VOA2, Watch(_DAC_SET_CH.VOA2, 10 / 0.1F)},
+        {_ADC_GET_CH.V_MPD, Watch(_DAC_SET_CH.MPD, 1.0E+10F / 10000000.0F)},
+        {_ADC_GET_CH.I_TMON, Watch(_DAC_SET_CH.TMON, 10000000.0F / 10000.0F)},
+        {_ADC_GET_CH.I_VOA1, Watch(_DAC_SET_CH.VOA1, 10000.0F / 100.0F)},
+        {_ADC_GET_CH.I_VOA2, Watch(_DAC_SET_CH.VOA2, 10000.0F / 100.0F)},
         {_ADC_GET_CH.V_TIA_LPKD_XI, Watch(_DAC_SET_CH.VPD_XIA, 10 * 0.5F)},
         {HEX_ADC_CH.GC_MON_XI, Watch(_DAC_SET_CH.TIA_GC1, 10)},
         {HEX_ADC_CH.GC_MON_XQ, Watch(_DAC_SET_CH.TIA_GC2, 10)},
         {HEX_ADC_CH.GC_MON_YI, Watch(_DAC_SET_CH.TIA_GC3, 10)},
         {HEX_ADC_CH.GC_MON_YQ, Watch(_DAC_SET_CH.TIA_GC4, 10)}
     }
+    ' MPD: 10 MOhm, in 0.1 nA. TMON: 10 kOhm, in 0.1 uA. VOA: 100 Ohm, in 0.1 mA. PDB_ID: half of
+    ' the XI-A bias, in 0.1 V. GC read-back: the GC voltage, in 0.1 V.
 
     Shared Sub New()
         For i As Integer = 0 To 7
-            ' Photodiode currents in pA through 10 MOhm.
+            ' Photodiode currents through 10 MOhm, in pA.
             s_dicMonitor(_ADC_GET_CH.LD_PD1 + i) = Watch(_DAC_SET_CH.VPD_XIA + i, 1.0E+12F / 10000000.0F)
         Next
         For i As Integer = 0 To 3
-            ' TIA VCC read back in units of 0.1 mV; peak detectors a quarter of VCC in 0.1 V.
+            ' TIA VCC read back in 0.1 mV; peak detectors at a quarter of VCC, in 0.1 V.
             s_dicMonitor(_ADC_GET_CH.TIA_VCC5V_I + i) = Watch(I_TIA_VCC_FIRST_CH + i, 10000)
             s_dicMonitor(_ADC_GET_CH.V_PKD1 + i) = Watch(I_TIA_VCC_FIRST_CH + i, 10 * 0.25F)
         Next
