@@ -47,7 +47,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linklblVOA.LinkClicked
         ' Switches to the second tab and focuses the matching input.
         TabControl1.SelectedIndex = 1
         txtSetVOAV1.Focus()
@@ -56,7 +56,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' There is no On Error here, so a runtime error does not reach Err_Exit.
     ''' </summary>
-    Private Sub btnGetMPD_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnGetMPD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGetMPD.Click
         Dim prg As String = ""
         Dim bRet As Boolean = False
         Dim Curr As Single = 0.0
@@ -85,17 +85,17 @@ Err_Exit:
     End Sub
 
 
-    Private Sub linklblMPD_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub linklblMPD_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linklblMPD.LinkClicked
         TabControl1.SelectedIndex = 1
         txtSetMPD.Focus()
     End Sub
 
-    Private Sub linklblPD_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub linklblPD_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linklblPD.LinkClicked
         TabControl1.SelectedIndex = 1
         txtPDBias1.Focus()
     End Sub
 
-    Private Sub linklblTMON_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub linklblTMON_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linklblTMON.LinkClicked
         TabControl1.SelectedIndex = 1
         txtGetTMon.Focus()
     End Sub
@@ -115,7 +115,7 @@ Err_Exit:
 
     End Sub
 
-    Private Sub btnSetPDBias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSetPDBias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetPDBias.Click
         Dim prg As String = ""
         Dim bRet As Boolean
         Dim idx As Integer
@@ -303,7 +303,7 @@ Err_Exit:
 
     End Sub
 
-    Private Sub btnGet8PD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnGet8PD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet8PD.Click
         Dim prg As String = ""
         Dim idx As Integer
         Dim Current(8) As Single
@@ -376,7 +376,7 @@ Err_Exit:
 
     End Sub
 
-    Private Sub btnSetMPDBias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSetMPDBias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetMPDBias.Click
         Dim prg As String = ""
         Dim bRet As Boolean = False
         Cursor.Current = Cursors.WaitCursor

@@ -96,7 +96,7 @@ Exit_Sub:
         Call Sub_ErrHandler(sErr, Err, "Get Current of VOA ", True, 0)
     End Sub
 
-    Private Sub btnSetAllSwtich_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnSetAllSwtich_Click(sender As System.Object, e As System.EventArgs) Handles btnSetAllSwtich.Click
         Dim sErr As String = ""
         '-----------------以下为选择器使用部分
         Dim liOn As Boolean
@@ -146,7 +146,7 @@ Exit_Sub:
 
     End Sub
 
-    Private Sub btnGetTMon_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnGetTMon_Click(sender As System.Object, e As System.EventArgs) Handles btnGetTMon.Click
         Dim sErr As String = ""
         Dim bErrExit As Boolean = False
         Dim liBoolean As Boolean

@@ -231,7 +231,7 @@ Set_ERROR:
     End Sub
 
 
-    Private Sub EngineeringToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EngineeringToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EngineeringToolStripMenuItem.Click
         frmPassword.ShowDialog()
     End Sub
 
@@ -378,7 +378,7 @@ Set_ERROR:
 
     End Sub
 
-    Private Sub txtMCX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMCX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMCX.TextChanged
         Cursor.Current = Cursors.WaitCursor
 
         ' Above 1.5 V the X side switches from GC set entry to VOA entry and GC readback. Below or
@@ -439,7 +439,7 @@ Set_ERROR:
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub txtMCY_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMCY_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMCY.TextChanged
         ' Same rule for the Y side. The Get button stays enabled while MC-X is still above 1.5 V.
         If Val(Trim(txtMCY.Text)) > 1.5 Then
             'disbale GC-YI&GC-YQ&GC-X
@@ -470,7 +470,7 @@ Set_ERROR:
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         FWVer = Nothing
         ' The firmware version is read from the board again each time About is opened.
         FWVer = ICR_CUS.FirmwareVer

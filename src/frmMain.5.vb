@@ -507,7 +507,7 @@ MyErrorHandler:
 
     End Sub
 
-    Private Sub txtPDBias1_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtPDBias1_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtPDBias1.KeyPress
 
         CheckInputLegality(txtPDBias1, e)
 
@@ -560,7 +560,7 @@ MyErrorHandler:
         CheckInputLegality(txtSetTMon, e)
 
     End Sub
-    Private Sub txtSetMPD_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtSetMPD_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtSetMPD.KeyPress
 
         CheckInputLegality(txtSetMPD, e)
 
@@ -626,25 +626,25 @@ MyErrorHandler:
 
     End Sub
 
-    Private Sub txtMCX_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMCX_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtMCX.KeyPress
 
         CheckInputLegality(txtMCX, e)
 
     End Sub
 
-    Private Sub txtMCY_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMCY_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtMCY.KeyPress
 
         CheckInputLegality(txtMCY, e)
 
     End Sub
 
-    Private Sub txtSHDX_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtSHDX_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtSHDX.KeyPress
 
         CheckInputLegality(txtSHDX, e)
 
     End Sub
 
-    Private Sub txtSHDY_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtSHDY_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtSHDY.KeyPress
 
         CheckInputLegality(txtSHDY, e)
 

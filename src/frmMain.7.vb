@@ -11,7 +11,7 @@ Imports PELDEVIO_ICR_CUSLib
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub TabControl1__Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabControl1__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.Click
         Dim ctrl1, ctrl2, ctrl3 As Control
         Dim strMsg As String = ""
         Dim bTest As Boolean = True

@@ -64,14 +64,10 @@ Public Class ConfigurationTests
                                      Main.txtItem.Text = "2002"
                                      Main.txtPN.Text = "ICR-NEW_02"
                                      Main.txtDescrip.Text = "Generated part"
-                                     Main.TabControl1.SelectedTab = Main.TabPage5
-                                     Main.btnGenerate.PerformClick()
+                                     Ui.Click(Main.btnGenerate)
                                  End Sub
         Try
-            Ui.Run(Sub() FenvoRio.My.MyProject.Forms.frmPassword.ShowDialog(), Sub(frm)
-                                                       CType(frm, frmPassword).txtPassword.Text = "ENGINEER"
-                                                       CType(frm, frmPassword).cmdOK.PerformClick()
-                                                   End Sub)
+            Ui.EnterEngineeringMode()
             Dim lstShown = Ui.Run(generate)
             Assert.Equal("Create new part number configration file successfully." & vbCrLf & "Path is " & Application.StartupPath & "\ICRConfig\2002(ICR-NEW_02).ini", Assert.Single(lstShown))
             Assert.Equal("2002", FN_sGetFromINI("Info", "Item Number", sNewFile))

@@ -9,6 +9,7 @@ Friend Module Ui
     Private ReadOnly m_queReplies As New Queue(Of Action(Of Form))
     Private ReadOnly m_lstShown As New List(Of String)
     Private ReadOnly m_setAnswered As New HashSet(Of Form)
+    Private ReadOnly m_dicSeen As New Dictionary(Of Form, Date)
     Private m_exFailure As Exception
 
     Friend ReadOnly Property Main As frmMain
@@ -30,19 +31,28 @@ Friend Module Ui
             Next
             m_lstShown.Clear()
             m_exFailure = Nothing
-            m_ctlInvoker.Invoke(New MethodInvoker(
+            Dim arBody = m_ctlInvoker.BeginInvoke(New MethodInvoker(
                 Sub()
                     Try
+                        ' A dialog answered in an earlier run may be shown again, as a new showing.
+                        m_setAnswered.Clear()
+                        m_dicSeen.Clear()
                         If Not Main.Visible Then
                             Main.Show()
                             ' The start leaves the USB Device menu open; a user's next click closes it.
                             Main.ToolStripMenuItem1.HideDropDown()
                         End If
+                        ' Under Mono, removing a tab page that holds the focus fails; a test starts
+                        ' with the focus on the tab control itself.
+                        Main.TabControl1.Focus()
                         body()
                     Catch ex As Exception
                         m_exFailure = ex
                     End Try
                 End Sub))
+            If Not arBody.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then
+                Throw New TimeoutException("Still busy on the UI thread; open dialogs: " & String.Join(", ", m_setAnswered.Select(AddressOf DialogText)))
+            End If
             If m_exFailure IsNot Nothing Then Throw New Exception("Failed on the UI thread", m_exFailure)
             Return New List(Of String)(m_lstShown)
         End SyncLock
@@ -72,6 +82,37 @@ Friend Module Ui
                        dlg.OK_Button.PerformClick()
                    End Sub)
     End Function
+
+    ''' <summary>Opens Engineering Mode from its menu with the right password.</summary>
+    Friend Function EnterEngineeringMode() As List(Of String)
+        Return Run(Sub()
+                       SelectBoard()
+                       Main.EngineeringToolStripMenuItem.PerformClick()
+                   End Sub, TypePassword("ENGINEER"))
+    End Function
+
+    ''' <summary>A reply to the password dialog: types the password and presses OK.</summary>
+    Friend Function TypePassword(ByVal sPassword As String) As Action(Of Form)
+        Return Sub(frm)
+                   CType(frm, frmPassword).txtPassword.Text = sPassword
+                   CType(frm, frmPassword).cmdOK.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Brings the button's tab to the front, as a user must, and clicks the button.</summary>
+    Friend Sub Click(ByVal btn As Button)
+        Dim ctlPage As Control = btn
+        While ctlPage IsNot Nothing AndAlso Not TypeOf ctlPage Is TabPage
+            ctlPage = ctlPage.Parent
+        End While
+        If ctlPage IsNot Nothing Then Main.TabControl1.SelectedTab = CType(ctlPage, TabPage)
+        btn.PerformClick()
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's mouse or key does, through its On... method.</summary>
+    Friend Sub Raise(ByVal ctl As Control, ByVal sOnEvent As String, ByVal e As EventArgs)
+        ctl.GetType().GetMethod(sOnEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, New Type() {e.GetType()}, Nothing).Invoke(ctl, New Object() {e})
+    End Sub
 
     ''' <summary>A reply that ends the dialog with this result.</summary>
     Friend Function Answer(ByVal eResult As DialogResult) As Action(Of Form)
@@ -106,11 +147,20 @@ Friend Module Ui
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         m_setAnswered.RemoveWhere(Function(frm) Not frm.Visible)
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If frm.Modal AndAlso frm.Visible AndAlso m_setAnswered.Add(frm) Then
+            If Not (frm.Modal AndAlso frm.Visible) OrElse m_setAnswered.Contains(frm) Then
+                m_dicSeen.Remove(frm)
+            ElseIf Not m_dicSeen.ContainsKey(frm) Then
+                m_dicSeen(frm) = Now
+            ElseIf Now - m_dicSeen(frm) > TimeSpan.FromMilliseconds(200) Then
+                ' Answered once it has been on screen a moment, after its Load and Shown.
+                m_dicSeen.Remove(frm)
+                m_setAnswered.Add(frm)
                 m_lstShown.Add(DialogText(frm))
-                Dim reply As Action(Of Form) = If(m_queReplies.Count > 0, m_queReplies.Dequeue(), Sub(f) f.Close())
+                ' A reply of Nothing, or none left, closes the dialog.
+                Dim reply As Action(Of Form) = If(m_queReplies.Count > 0, m_queReplies.Dequeue(), Nothing)
+                If reply Is Nothing Then reply = Sub(f) f.Close()
                 ' Begun later, so a dialog that the reply opens is answered by the next tick.
-                frm.BeginInvoke(New MethodInvoker(Sub() reply(frm)))
+                m_ctlInvoker.BeginInvoke(New MethodInvoker(Sub() reply(frm)))
             End If
         Next
     End Sub
