@@ -264,14 +264,14 @@ Exit_Sub:
                 GoTo Exit_Sub
             End If
 
-            ' In the both-IQ layout rows start at 0, whereas the four-channel layout leaves row 0
-            ' empty and starts at 1. Only XI (channel 2) and YI (channel 4) are driven, and the
-            ' XQ/YQ power switches are not touched below.
-            ReDim PoweronArrary(1, 1)
-            PoweronArrary(0, 0) = 2
-            PoweronArrary(0, 1) = Val(txtTIAV1.Text)
-            PoweronArrary(1, 0) = 4
-            PoweronArrary(1, 1) = Val(txtTIAV3.Text)
+            ' As in the four-channel layout, row 0 stays empty and rows start at 1. Only XI
+            ' (channel 2) and YI (channel 4) are driven, and the XQ/YQ power switches are not
+            ' touched below.
+            ReDim PoweronArrary(2, 2)
+            PoweronArrary(1, 0) = 2
+            PoweronArrary(1, 1) = Val(txtTIAV1.Text)
+            PoweronArrary(2, 0) = 4
+            PoweronArrary(2, 1) = Val(txtTIAV3.Text)
 
             If Val(txtTIAV1.Text) < 3.3 Or
                 Val(txtTIAV3.Text) < 3.3 Then

@@ -75,8 +75,8 @@ Err_Handler:
         End If
 
         If tICRFunction.bSHD Then
-            ' With bMCBothXY only TIA_SHD1 is read into txtSHDX, so txtSHDY is not refreshed.
-            If tICRFunction.bMCBothXY Then
+            ' With bSHDBothXY only TIA_SHD1 is read into txtSHDX; txtSHDY is not in use.
+            If tICRFunction.bSHDBothXY Then
                 bOk = ICR_CUS.GetChannelVoltage(_DAC_SET_CH.TIA_SHD1, fValue)
                 If Not bOk Then sMsg = "Error! ICR_CUS.GetChannelVoltage " & vbCrLf & "Please check ICR Mother Board connection!" : GoTo Err_Handler
                 txtSHDX.Text = Format(fValue, "0.000")
