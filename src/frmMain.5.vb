@@ -252,6 +252,8 @@ Partial Public Class frmMain
         AllButtonOnOff(False)
         ToolStripStatusLabel2.Text = "ICR P/N Configuration File : None ICR P/N selected"
         ' Only TabPage1 remains after this. Tabs for the unloaded P/N are removed.
+        ' Under Mono, removing a tab page that holds the focus fails, so the tab control takes it first.
+        TabControl1.Focus()
         TabControl1.Controls.Clear()
         TabControl1.Controls.Add(TabPage1)
 
@@ -356,6 +358,8 @@ MyErrorHandler:
                                 ' The panels are reset on any removal with a key, even when the
                                 ' removed board was not the selected one.
                                 AllButtonOnOff(False)
+                                ' Under Mono, removing a tab page that holds the focus fails, so the tab control takes it first.
+                                TabControl1.Focus()
                                 TabControl1.Controls.Clear()
                                 TabControl1.Controls.Add(TabPage1)
 

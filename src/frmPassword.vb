@@ -41,6 +41,8 @@ Public Class frmPassword
         frmMain.chkPD7.Visible = False
         frmMain.chkPD8.Visible = False
 
+        ' Under Mono, removing a tab page that holds the focus fails, so the tab control takes it first.
+        frmMain.TabControl1.Focus()
         frmMain.TabControl1.Controls.Remove(frmMain.TabPage5)
         frmMain.TabControl1.Controls.Remove(frmMain.TabPage2)
 

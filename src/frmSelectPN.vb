@@ -253,6 +253,8 @@ Public Class frmSelectPN
 
         ' Clearing and re-adding leaves only tab pages 1, 3, 4 and 6 shown, in that order, with
         ' page 1 selected.
+        ' Under Mono, removing a tab page that holds the focus fails, so the tab control takes it first.
+        frmMain.TabControl1.Focus()
         frmMain.TabControl1.Controls.Clear()
         frmMain.TabControl1.Controls.Add(frmMain.TabPage1)
         frmMain.TabControl1.Controls.Add(frmMain.TabPage3)

@@ -42,9 +42,6 @@ Friend Module Ui
                             ' The start leaves the USB Device menu open; a user's next click closes it.
                             Main.ToolStripMenuItem1.HideDropDown()
                         End If
-                        ' Under Mono, removing a tab page that holds the focus fails; a test starts
-                        ' with the focus on the tab control itself.
-                        Main.TabControl1.Focus()
                         body()
                     Catch ex As Exception
                         m_exFailure = ex
