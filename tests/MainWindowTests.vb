@@ -9,7 +9,7 @@ Public Class MainWindowTests
                    sFirmware = CType(frm, frmAbout).LabelFWVer.Text
                    frm.Close()
                End Sub)
-        Assert.Equal("Firmware Ver. of Mother Board: V1.0 (board stand-in)", sFirmware)
+        Assert.Equal("Firmware Ver. of Mother Board: V1.00", sFirmware)
     End Sub
 
     <Fact>

@@ -170,7 +170,7 @@ Public Class ICR_CUS_PCB
     Public ReadOnly Property FirmwareVer As String
         Get
             If Not Attached() Then Return Nothing
-            Return "1.0 (board stand-in)"
+            Return "1.00"
         End Get
     End Property
 
