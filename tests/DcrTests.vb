@@ -1,11 +1,5 @@
 Public Class DcrTests
 
-    Private Shared Function Voltage(ByVal eChannel As _DAC_SET_CH) As Single
-        Dim fVoltage As Single
-        Assert.True(ICR_CUS.GetChannelVoltage(eChannel, fVoltage))
-        Return fVoltage
-    End Function
-
     Private Shared Sub SetPDBias(ByVal sBias As String)
         For Each txtBias In {Main.txtPDBias1, Main.txtPDBias2, Main.txtPDBias3, Main.txtPDBias4, Main.txtPDBias5, Main.txtPDBias6, Main.txtPDBias7, Main.txtPDBias8}
             txtBias.Text = sBias

@@ -29,12 +29,6 @@ Public Class TiaTests
         End Try
     End Sub
 
-    Private Shared Function Voltage(ByVal iChannel As Integer) As Single
-        Dim fVoltage As Single
-        Assert.True(ICR_CUS.GetChannelVoltage(iChannel, fVoltage))
-        Return fVoltage
-    End Function
-
     <Fact>
     Public Sub SetTIAVCC_WithOneVCCForIAndQ_WritesTheXAndYChannels()
         WithXYPart(Sub()

@@ -96,6 +96,13 @@ Friend Module Ui
                End Sub
     End Function
 
+    ''' <summary>The voltage the board holds on a DAC channel.</summary>
+    Friend Function Voltage(ByVal iChannel As Integer) As Single
+        Dim fVoltage As Single
+        Assert.True(ICR_CUS.GetChannelVoltage(iChannel, fVoltage))
+        Return fVoltage
+    End Function
+
     ''' <summary>Brings the button's tab to the front, as a user must, and clicks the button.</summary>
     Friend Sub Click(ByVal btn As Button)
         Dim ctlPage As Control = btn

@@ -156,15 +156,17 @@ Public Class ICR_CUS_PCB
         Return New KeyValuePair(Of Integer, Single)(iChannel, fFactor)
     End Function
 
-    Private Function Attached() As Boolean
+    ''' <summary>The names of the attached boards, as the program lists them.</summary>
+    Private Shared Function Boards() As List(Of String)
+        Dim lstBoards As New List(Of String)
         For Each sDevice As String() In FN_lstAttached()
-            If sDevice(0) = S_BOARD_NAME AndAlso String.Equals(BoardName(sDevice(1)), USBDeviceName, StringComparison.OrdinalIgnoreCase) Then Return True
+            If sDevice(0) = S_BOARD_NAME Then lstBoards.Add(sDevice(1).Substring(sDevice(1).LastIndexOf("\"c) + 1).ToUpper())
         Next
-        Return False
+        Return lstBoards
     End Function
 
-    Private Shared Function BoardName(ByVal sDeviceID As String) As String
-        Return sDeviceID.Substring(sDeviceID.LastIndexOf("\"c) + 1).ToUpper()
+    Private Function Attached() As Boolean
+        Return Boards().Contains(USBDeviceName, StringComparer.OrdinalIgnoreCase)
     End Function
 
     Public ReadOnly Property FirmwareVer As String
@@ -176,10 +178,7 @@ Public Class ICR_CUS_PCB
 
     ''' <summary>The name of the iIndex-th attached board, counted from 0; "NoDevice" past the last.</summary>
     Public Function GetMultiUSBDeviceName(ByVal iIndex As Integer) As String
-        Dim lstBoards As New List(Of String)
-        For Each sDevice As String() In FN_lstAttached()
-            If sDevice(0) = S_BOARD_NAME Then lstBoards.Add(BoardName(sDevice(1)))
-        Next
+        Dim lstBoards As List(Of String) = Boards()
         If iIndex < 0 OrElse iIndex >= lstBoards.Count Then Return "NoDevice"
         Return lstBoards(iIndex)
     End Function
