@@ -350,9 +350,10 @@ Err_Exit:
                 txtPDBias6.Text = 0
                 txtPDBias7.Text = 0
                 txtPDBias8.Text = 0
-                ' Reuses the bias handler with every box at 0. Its checks still apply, so with TIA
-                ' VCC on, 0 is below 4.7 and that handler restores the dPD values instead of
-                ' writing. It runs again for each channel over the limit.
+                ' The bias handler refuses a bias below 4.7 V until TIA VCC is off, so All TIA Off
+                ' runs first, as in All ICR Power Off; then the bias handler writes every box at 0.
+                ' Both run again for each channel over the limit.
+                tbnAllTIAOff_Click(sender, e)
                 btnSetPDBias_Click(sender, e)
 
                 ' The loop keeps going after a trip, and the readings are still shown below.

@@ -181,6 +181,8 @@ Exit_Sub:
 
         Dim sSw As String = ""
 
+        ' A box that is empty or no number fails the range check below and is reported there.
+        On Error GoTo Exit_Sub
         Cursor.Current = Cursors.WaitCursor
         If Not bSelectPNDone Then
             sErr = "Please select ICR P/N configration file firstly."
@@ -423,6 +425,8 @@ Exit_Sub:
         Dim PoweronArrary(,) As String
         Dim liArrayofChannelMonitor() As Integer
         Dim lfValue As Single = 0
+        ' A box that is empty or no number fails the limit check below and is reported there.
+        On Error GoTo Exit_Sub
         Cursor.Current = Cursors.WaitCursor
         If Not bSelectPNDone Then
             sErr = "Please select PN configration file firstly. "

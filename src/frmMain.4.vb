@@ -10,6 +10,8 @@ Partial Public Class frmMain
         Dim nValueInput As Single = 0
         Dim sHistoryCMD As String = ""
 
+        ' A box that is empty or no number fails the conversion below and is reported there.
+        On Error GoTo Set_ERROR
         Cursor.Current = Cursors.WaitCursor
 
         ' Every hardware step needs the P/N configuration file to be selected first.
@@ -59,8 +61,8 @@ Partial Public Class frmMain
 
         '*******Disable Y Side of SHD if the Object is Enabled = False 
         If tICRFunction.bSHD = True Then
-            ' This block runs even after the block above. With both flags set, TIA_SHD1 is written
-            ' twice with the same X entry.
+            ' With bSHDBothXY one SHD drives X and Y: txtSHDY is disabled, so the block above is
+            ' skipped and the single box goes to TIA_SHD1.
             If tICRFunction.bSHDBothXY = True Then
                 If FN_bSetSwitchByArrary(New String() {Nothing, "SHD-X"}, "", sCMD) = False Then
                     GoTo Set_ERROR
@@ -314,7 +316,7 @@ Set_ERROR:
     Private Function bCheckCase(ByVal sender As Object) As Boolean
         Dim objItem As Object
         Dim objToolStrip As ToolStripDropDownItem
-        Dim objToolStripMenuItem As New ToolStripMenuItem
+        Dim objToolStripMenuItem As ToolStripMenuItem = sender.OwnerItem
 
         For Each objItem In objToolStripMenuItem.DropDownItems
             If objItem.GetType().ToString().Contains("ToolStripSeparator") Then

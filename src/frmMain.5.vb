@@ -256,9 +256,11 @@ Partial Public Class frmMain
         TabControl1.Focus()
         TabControl1.Controls.Clear()
         TabControl1.Controls.Add(TabPage1)
+        Me.Cursor = Cursors.Default
 
         Exit Sub
 MyErrorHandler:
+        Me.Cursor = Cursors.Default
         Sub_ErrHandler(sErrMsg, Err, "All ICR Power Off ", True, 0)
     End Sub
 

@@ -47,8 +47,8 @@ Public Class frmPassword
         frmMain.TabControl1.Controls.Remove(frmMain.TabPage2)
 
 
-        ' Either the stored password or the second literal is accepted, case-insensitively.
-        If txtPassword.Text.ToUpper = m_sPassword.ToUpper Or txtPassword.Text.ToUpper = "SYNEVIK" Then
+        ' Only the stored password is accepted, case-insensitively.
+        If txtPassword.Text.ToUpper = m_sPassword.ToUpper Then
             ' TabPage2 comes back only with a device connected. The Find check stops it being
             ' added twice.
             If frmMain.TabControl1.Controls.Find(frmMain.TabPage2.Name, False).Count <= 0 And bConnectDevice Then

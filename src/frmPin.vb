@@ -13,7 +13,7 @@ Public Class frmPin
         End If
         If bSelectPortDone = False Then
             MsgBox("Click Menu{USB Device} to select USB device firstly.", MsgBoxStyle.Information)
-            Exit Sub
+            GoTo errHandle
         End If
 
 

@@ -27,12 +27,9 @@ Public Class frmSelectPN
 
         If bSelectPortDone = False Then
             MsgBox("Click Menu{USB Device} to select USB device firstly.", MsgBoxStyle.Information)
-            Exit Sub
+            GoTo ErrHandler
         End If
 
-        ' Setting DialogResult on a dialog shown modally closes it once this handler returns, even
-        ' when a later step jumps to ErrHandler.
-        Me.DialogResult = DialogResult.OK
         ' With a DropDownList and no selection, SelectedItem is Nothing and Trim turns it into "",
         ' which the check below rejects.
         cboConfigFiles.Text = Trim(cboConfigFiles.SelectedItem)
@@ -69,7 +66,9 @@ Public Class frmSelectPN
         frmMain.ToolStripStatusLabel2.Text = "ICR P/N Configuration File : " & sPN
         bSelectPNDone = True
 
-        ' Close does not end this handler, so the main window updates below still run.
+        ' Only a loaded part ends the dialog with OK; after an earlier error it stays open for
+        ' another try. Close does not end this handler, so the main window updates below still run.
+        Me.DialogResult = DialogResult.OK
         Me.Close()
 
         AllButtonOnOff(True)
@@ -279,7 +278,7 @@ ErrHandler:
         Cancel_Button.Enabled = True
         btnReloadConfigFiles.Enabled = True
         ' Err holds the last runtime error, if any, next to the message set above.
-        Call Sub_ErrHandler(sErrorMessage, Err, "Select the PN configuration file")
+        Call Sub_ErrHandler(sErrorMessage, Err, "Select the PN configuration file", True)
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _

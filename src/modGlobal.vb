@@ -447,8 +447,8 @@ L1:
             sErrMsg = "[FN_bGetNumFromStr] " & vbCrLf & "Error! FN_bGetNumFromStr processing   :  " & sStr & "  error."
         End If
 
-        ' The return is always True; callers must check sErrMsg to detect a string without digits.
-        bReturnValue = True
+        ' A string without digits returns False, with sErrMsg set.
+        bReturnValue = rm.Success
         Return bReturnValue
     End Function
 

@@ -24,6 +24,32 @@ Public Class ConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub LoadConfiguration_OKWithoutADeviceOrAFile_SaysSoAndLetsTheUserTryAgain()
+        Ui.Restart()
+        Dim lstShown = Ui.Run(Sub()
+                                  SelectBoard()
+                                  Main.LoadConfiToolStripMenuItem.PerformClick()
+                              End Sub,
+                              Sub(frm)
+                                  Dim dlg = CType(frm, frmSelectPN)
+                                  Dim mnuBoard = CType(Main.ToolStripMenuItem1.DropDownItems("ICR0001"), ToolStripMenuItem)
+                                  mnuBoard.Checked = False
+                                  dlg.OK_Button.PerformClick()
+                                  mnuBoard.Checked = True
+                                  dlg.cboConfigFiles.SelectedIndex = -1
+                                  dlg.OK_Button.PerformClick()
+                                  ' Once these clicks are over, the dialog is still there for another try.
+                                  dlg.BeginInvoke(New MethodInvoker(Sub()
+                                                                        Assert.True(dlg.Visible)
+                                                                        dlg.cboConfigFiles.SelectedItem = S_SAMPLE_PART
+                                                                        dlg.OK_Button.PerformClick()
+                                                                    End Sub))
+                              End Sub)
+        Assert.Equal(New String() {"Please Select Part Number", "Click Menu{USB Device} to select USB device firstly.", "Please select ICR P/N configuration file firstly."}, lstShown)
+        Ui.Run(Sub() Assert.Equal("ICR P/N Configuration File : " & S_SAMPLE_PART, Main.ToolStripStatusLabel2.Text))
+    End Sub
+
+    <Fact>
     Public Sub PNFile_WithABadValueOrAMissingName_IsRefusedWithItsMessage()
         Dim sPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "bad-part.ini")
         Try

@@ -8,7 +8,7 @@ Public Class DcrTests
     End Sub
 
     <Fact>
-    Public Sub PDBias_IsSetOnChannels8To15_ReadBack_AndGivesThe8PDCurrents()
+    Public Sub PDBias_IsSetOnChannels8To15_ReadBack_AndGivesThe8PDCurrents_CutTo0VOver200mA()
         Ui.LoadPart()
         Assert.Empty(Ui.Run(Sub()
                                 SetPDBias("5")
@@ -22,6 +22,16 @@ Public Class DcrTests
                                 Assert.Equal("0.5000000", Main.txtPD1.Text)
                                 Assert.Equal("0.5000000", Main.txtPD8.Text)
                             End Sub))
+        Ui.Run(Sub() Ui.Click(Main.btnPowerOn))
+        ' 4.7 V across a shorted photodiode's 10 Ohm is 470 mA; TIA VCC is still on.
+        ICR_CUS.PDLoad = 10
+        Try
+            Assert.Equal(New String() {"Error! Current more than 200 mA , set voltage to 0 V ."}, Ui.Run(Sub() Ui.Click(Main.btnGet8PD)))
+        Finally
+            ICR_CUS.PDLoad = 10000000.0F
+        End Try
+        Assert.Equal(0F, Voltage(_DAC_SET_CH.VPD_XIA))
+        Assert.Equal(0F, Voltage(_DAC_SET_CH.VPD_YQD))
     End Sub
 
     <Fact>

@@ -9,9 +9,10 @@ Public Class EngineeringTests
                               End Sub,
                               Sub(frm)
                                   Ui.TypePassword("guess")(frm)
+                                  Ui.TypePassword("synevik")(frm)
                                   CType(frm, frmPassword).Button1.PerformClick()
                               End Sub)
-        Assert.Equal(New String() {"Password", "Invalid Password, try again!"}, lstShown)
+        Assert.Equal(New String() {"Password", "Invalid Password, try again!", "Invalid Password, try again!"}, lstShown)
         Ui.EnterEngineeringMode()
         Ui.Run(Sub()
                    Assert.Contains(Main.TabPage2, Main.TabControl1.TabPages.Cast(Of TabPage)())

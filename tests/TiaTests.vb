@@ -54,4 +54,19 @@ Public Class TiaTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SetVoltage_WithAnEmptyBox_ReportsTheErrorInsteadOfThrowing()
+        Ui.LoadPart()
+        Dim lstShown = Ui.Run(Sub()
+                                  Ui.Click(Main.btnAllPDOn)
+                                  For Each setting In {({Main.txtMCX, Main.btnSetGC}), ({Main.txtTIAV1, Main.btnSetTIA}), ({Main.txtBWC1, Main.btnSetBWC})}
+                                      setting(0).Text = ""
+                                      Ui.Click(CType(setting(1), Button))
+                                      setting(0).Text = "0"
+                                  Next
+                              End Sub)
+        Assert.Equal(3, lstShown.Count)
+        Assert.All(lstShown, Sub(sShown) Assert.StartsWith("System error 13: ", sShown))
+    End Sub
+
 End Class

@@ -122,6 +122,9 @@ Public Class ICR_CUS_PCB
     Public Property USBDeviceName As String
     Public Property InitIntefaceType As _INTER_MODE
 
+    ''' <summary>The photodiodes' load in Ohm; a low one stands for a shorted part.</summary>
+    Public Property PDLoad As Single = 10000000.0F
+
     ''' <summary>
     ''' The monitor channels: the DAC channel each one watches, and the factor from that channel's
     ''' voltage to the reading, set by the load on the channel and the unit the screen divides by.
@@ -141,10 +144,6 @@ Public Class ICR_CUS_PCB
     ' the XI-A bias, in 0.1 V. GC read-back: the GC voltage, in 0.1 V.
 
     Shared Sub New()
-        For i As Integer = 0 To 7
-            ' Photodiode currents through 10 MOhm, in pA.
-            s_dicMonitor(_ADC_GET_CH.LD_PD1 + i) = Watch(_DAC_SET_CH.VPD_XIA + i, 1.0E+12F / 10000000.0F)
-        Next
         For i As Integer = 0 To 3
             ' TIA VCC read back in 0.1 mV; peak detectors at a quarter of VCC, in 0.1 V.
             s_dicMonitor(_ADC_GET_CH.TIA_VCC5V_I + i) = Watch(I_TIA_VCC_FIRST_CH + i, 10000)
@@ -226,6 +225,11 @@ Public Class ICR_CUS_PCB
             ' TIA supply current through 50 Ohm, in 0.1 mA, flowing only while its power switch is on.
             Dim iTIA As Integer = eChannel - _ADC_GET_CH.I_TIA1
             fValue = If(m_bTIAPower(iTIA), Voltage(I_TIA_VCC_FIRST_CH + iTIA) * 10 / 0.05F, 0)
+            Return True
+        End If
+        If eChannel >= _ADC_GET_CH.LD_PD1 AndAlso eChannel <= _ADC_GET_CH.LD_PD8 Then
+            ' Photodiode current through PDLoad, in pA.
+            fValue = Voltage(_DAC_SET_CH.VPD_XIA + eChannel - _ADC_GET_CH.LD_PD1) * 1.0E+12F / PDLoad
             Return True
         End If
         If Not s_dicMonitor.ContainsKey(eChannel) Then Return False
