@@ -1024,9 +1024,9 @@ L0:
             End If
         Next
 
-        If iCount > 0 Then
-            ' iSelectItem must be below the number of listed files; otherwise the exception is
-            ' routed to L0.
+        ' The last chosen file stays selected while it is still in range; after files are removed
+        ' the list opens with no selection.
+        If iCount > iSelectItem Then
             frmSelectPN.cboConfigFiles.SelectedIndex = iSelectItem
             frmSelectPN.cboConfigFiles.Text = frmSelectPN.cboConfigFiles.SelectedItem
         End If

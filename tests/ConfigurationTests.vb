@@ -50,6 +50,28 @@ Public Class ConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub LoadConfiguration_AfterAPNFileIsRemoved_StillOpens()
+        Dim sPath As String = IO.Path.Combine(s_sConfigDir, "9999(ICR-REMOVED).ini")
+        IO.File.Copy(IO.Path.Combine(s_sConfigDir, S_SAMPLE_PART & ".ini"), sPath)
+        Try
+            Ui.Run(Sub()
+                       SelectBoard()
+                       Main.LoadConfiToolStripMenuItem.PerformClick()
+                   End Sub,
+                   Sub(frm)
+                       Dim dlg = CType(frm, frmSelectPN)
+                       ' The last listed part, whose index is past the end once a file goes.
+                       dlg.cboConfigFiles.SelectedIndex = dlg.cboConfigFiles.Items.Count - 1
+                       dlg.OK_Button.PerformClick()
+                   End Sub)
+        Finally
+            IO.File.SetAttributes(sPath, IO.FileAttributes.Normal)
+            IO.File.Delete(sPath)
+        End Try
+        Assert.Equal(New String() {"Please Select Part Number"}, Ui.LoadPart())
+    End Sub
+
+    <Fact>
     Public Sub PNFile_WithABadValueOrAMissingName_IsRefusedWithItsMessage()
         Dim sPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "bad-part.ini")
         Try

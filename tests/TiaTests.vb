@@ -24,8 +24,6 @@ Public Class TiaTests
         Finally
             IO.File.SetAttributes(sPath, IO.FileAttributes.Normal)
             IO.File.Delete(sPath)
-            ' The list that Load Configuration opens would still point past its end.
-            iSelectItem = 0
         End Try
     End Sub
 
