@@ -26,25 +26,20 @@ Public Class ConfigurationTests
     <Fact>
     Public Sub LoadConfiguration_OKWithoutADeviceOrAFile_SaysSoAndLetsTheUserTryAgain()
         Ui.Restart()
-        Dim lstShown = Ui.Run(Sub()
-                                  SelectBoard()
-                                  Main.LoadConfiToolStripMenuItem.PerformClick()
-                              End Sub,
-                              Sub(frm)
-                                  Dim dlg = CType(frm, frmSelectPN)
-                                  Dim mnuBoard = CType(Main.ToolStripMenuItem1.DropDownItems("ICR0001"), ToolStripMenuItem)
-                                  mnuBoard.Checked = False
-                                  dlg.OK_Button.PerformClick()
-                                  mnuBoard.Checked = True
-                                  dlg.cboConfigFiles.SelectedIndex = -1
-                                  dlg.OK_Button.PerformClick()
-                                  ' Once these clicks are over, the dialog is still there for another try.
-                                  dlg.BeginInvoke(New MethodInvoker(Sub()
-                                                                        Assert.True(dlg.Visible)
-                                                                        dlg.cboConfigFiles.SelectedItem = S_SAMPLE_PART
-                                                                        dlg.OK_Button.PerformClick()
-                                                                    End Sub))
-                              End Sub)
+        Dim lstShown = Ui.LoadConfiguration(Sub(dlg)
+                                                Dim mnuBoard = CType(Main.ToolStripMenuItem1.DropDownItems("ICR0001"), ToolStripMenuItem)
+                                                mnuBoard.Checked = False
+                                                dlg.OK_Button.PerformClick()
+                                                mnuBoard.Checked = True
+                                                dlg.cboConfigFiles.SelectedIndex = -1
+                                                dlg.OK_Button.PerformClick()
+                                                ' Once these clicks are over, the dialog is still there for another try.
+                                                dlg.BeginInvoke(New MethodInvoker(Sub()
+                                                                                      Assert.True(dlg.Visible)
+                                                                                      dlg.cboConfigFiles.SelectedItem = S_SAMPLE_PART
+                                                                                      dlg.OK_Button.PerformClick()
+                                                                                  End Sub))
+                                            End Sub)
         Assert.Equal(New String() {"Please Select Part Number", "Click Menu{USB Device} to select USB device firstly.", "Please select ICR P/N configuration file firstly."}, lstShown)
         Ui.Run(Sub() Assert.Equal("ICR P/N Configuration File : " & S_SAMPLE_PART, Main.ToolStripStatusLabel2.Text))
     End Sub
@@ -54,16 +49,11 @@ Public Class ConfigurationTests
         Dim sPath As String = IO.Path.Combine(s_sConfigDir, "9999(ICR-REMOVED).ini")
         IO.File.Copy(IO.Path.Combine(s_sConfigDir, S_SAMPLE_PART & ".ini"), sPath)
         Try
-            Ui.Run(Sub()
-                       SelectBoard()
-                       Main.LoadConfiToolStripMenuItem.PerformClick()
-                   End Sub,
-                   Sub(frm)
-                       Dim dlg = CType(frm, frmSelectPN)
-                       ' The last listed part, whose index is past the end once a file goes.
-                       dlg.cboConfigFiles.SelectedIndex = dlg.cboConfigFiles.Items.Count - 1
-                       dlg.OK_Button.PerformClick()
-                   End Sub)
+            Ui.LoadConfiguration(Sub(dlg)
+                                     ' The last listed part, whose index is past the end once a file goes.
+                                     dlg.cboConfigFiles.SelectedIndex = dlg.cboConfigFiles.Items.Count - 1
+                                     dlg.OK_Button.PerformClick()
+                                 End Sub)
         Finally
             IO.File.SetAttributes(sPath, IO.FileAttributes.Normal)
             IO.File.Delete(sPath)

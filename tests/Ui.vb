@@ -67,17 +67,21 @@ Friend Module Ui
         Main.ToolStripMenuItem1.DropDownItems("ICR0001").PerformClick()
     End Sub
 
-    ''' <summary>Selects the board and loads a part through Load Configuration's OK.</summary>
-    Friend Function LoadPart(Optional ByVal sPart As String = S_SAMPLE_PART) As List(Of String)
+    ''' <summary>Selects the board and opens Load Configuration; reply answers its dialog.</summary>
+    Friend Function LoadConfiguration(ByVal reply As Action(Of frmSelectPN)) As List(Of String)
         Return Run(Sub()
                        SelectBoard()
                        Main.LoadConfiToolStripMenuItem.PerformClick()
                    End Sub,
-                   Sub(frm)
-                       Dim dlg = CType(frm, frmSelectPN)
-                       dlg.cboConfigFiles.SelectedItem = sPart
-                       dlg.OK_Button.PerformClick()
-                   End Sub)
+                   Sub(frm) reply(CType(frm, frmSelectPN)))
+    End Function
+
+    ''' <summary>Selects the board and loads a part through Load Configuration's OK.</summary>
+    Friend Function LoadPart(Optional ByVal sPart As String = S_SAMPLE_PART) As List(Of String)
+        Return LoadConfiguration(Sub(dlg)
+                                     dlg.cboConfigFiles.SelectedItem = sPart
+                                     dlg.OK_Button.PerformClick()
+                                 End Sub)
     End Function
 
     ''' <summary>Opens Engineering Mode from its menu with the right password.</summary>
