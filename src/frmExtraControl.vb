@@ -112,10 +112,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl1.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         ' Unchecked converts to False. Checked and Indeterminate both convert to True and send the
         ' external control command.
         If CBool(chkExtraControl1.CheckState) Then
@@ -134,10 +131,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl2.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         If CBool(chkExtraControl2.CheckState) Then
             If Not FN_bSetSwitchByStr("Extra-GC-XQ", "", sException) Then
             End If
@@ -150,10 +144,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl3.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         If CBool(chkExtraControl3.CheckState) Then
             If Not FN_bSetSwitchByStr("Extra-GC-YI", "", sException) Then
             End If
@@ -166,10 +157,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl4.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         If CBool(chkExtraControl4.CheckState) Then
             If Not FN_bSetSwitchByStr("Extra-GC-YQ", "", sException) Then
             End If
@@ -182,10 +170,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl5.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         If CBool(chkExtraControl5.CheckState) Then
             If Not FN_bSetSwitchByStr("Extra-OA-XI", "", sException) Then
             End If
@@ -198,10 +183,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl6_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl6.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         If CBool(chkExtraControl6.CheckState) Then
             If Not FN_bSetSwitchByStr("Extra-OA-XQ", "", sException) Then
             End If
@@ -214,10 +196,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl7_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl7.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         If CBool(chkExtraControl7.CheckState) Then
             If Not FN_bSetSwitchByStr("Extra-OA-YI", "", sException) Then
             End If
@@ -230,10 +209,7 @@ Public Class frmExtraControl
 
     Private Sub chkExtraControl8_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkExtraControl8.CheckedChanged
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim bSuccess As Boolean
         Dim sException As String = ""
-        Dim bBusy As Boolean = False
-        Dim nProgress As Single = 0
         If CBool(chkExtraControl8.CheckState) Then
             If Not FN_bSetSwitchByStr("Extra-OA-YQ", "", sException) Then
             End If

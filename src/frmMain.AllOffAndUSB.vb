@@ -1,6 +1,5 @@
 Imports System.Runtime.InteropServices
 Imports System.Management
-Imports USBDevDBT
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
@@ -17,8 +16,6 @@ Partial Public Class frmMain
         Dim i As Integer, j As Integer
         Dim sErrMsg As String = ""
         Dim arrayTemp(,) As String
-        Dim fOriginVoltTemp As Single = 0
-        Dim sOriginStatusTemp As String = ""
         iWhichDAC = 0
         j = 0
         Dim sTempSwitchListTK(8) As String
@@ -292,9 +289,7 @@ MyErrorHandler:
     End Sub
 
     Private Sub UnregisterNotification()
-        Dim intResult As UInt32
-        intResult = UnregisterDeviceNotification(hNotifyDevNode)
-        Exit Sub
+        UnregisterDeviceNotification(hNotifyDevNode)
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)

@@ -15,7 +15,6 @@ Partial Public Class frmMain
     Public Sub tbnAllTIAOff_Click(sender As System.Object, e As System.EventArgs) Handles tbnAllTIAOff.Click
         Dim sErrMsg As String = ""
         Dim bGood As Boolean = False
-        Dim fRTN As Single = 0
         Dim sCmd As String = ""
         Dim iVal As Integer = 0
         Dim sCh(8) As String

@@ -7,8 +7,6 @@ Partial Public Class frmMain
         Dim sCMD As String = ""
         Dim bReturn As Boolean = False
         Dim sCmd2D(,) As String
-        Dim nValueInput As Single = 0
-        Dim sHistoryCMD As String = ""
 
         ' A box that is empty or no number fails the conversion below and is reported there.
         On Error GoTo Set_ERROR
@@ -259,10 +257,7 @@ Set_ERROR:
     Private Sub btnGetGC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetGC.Click
         Dim sCMD As String = ""
         Dim iAddressList() As Integer
-        Dim bReturn As Boolean = False
         Dim nMeasuredValue() As Single
-        Dim nValueInput As Single = 0
-        Dim sHistoryCMD As String = ""
 
         Cursor.Current = Cursors.WaitCursor
 
@@ -315,14 +310,12 @@ Set_ERROR:
 
     Private Function bCheckCase(ByVal sender As Object) As Boolean
         Dim objItem As Object
-        Dim objToolStrip As ToolStripDropDownItem
         Dim objToolStripMenuItem As ToolStripMenuItem = sender.OwnerItem
 
         For Each objItem In objToolStripMenuItem.DropDownItems
             If objItem.GetType().ToString().Contains("ToolStripSeparator") Then
                 'Separator
             Else
-                objToolStrip = CType(objItem, ToolStripDropDownItem)
                 If objItem.text = sender.text Then
                 Else
                     objItem.checkstate = CheckState.Unchecked

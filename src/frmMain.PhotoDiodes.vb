@@ -2,8 +2,6 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim prg As String = ""
-
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
 
         Me.Text = "BravoRo ICR CUS Identifier Utility V" & My.Application.Info.Version.Major.ToString & "." & My.Application.Info.Version.Minor.ToString & "." & My.Application.Info.Version.Revision.ToString
@@ -60,7 +58,6 @@ Partial Public Class frmMain
         Dim prg As String = ""
         Dim bRet As Boolean = False
         Dim Curr As Single = 0.0
-        Dim temp As String = ""
 
         Cursor.Current = Cursors.WaitCursor
 
@@ -119,7 +116,6 @@ Err_Exit:
         Dim prg As String = ""
         Dim bRet As Boolean
         Dim idx As Integer
-        Dim ArryPDStr(8) As String
 
         ' Set before any check, so an early exit leaves it True.
         bPDPowerOn = True
@@ -132,15 +128,6 @@ Err_Exit:
         End If
 
         Cursor.Current = Cursors.WaitCursor
-
-        ArryPDStr(1) = "PD-XI-A"
-        ArryPDStr(2) = "PD-XI-B"
-        ArryPDStr(3) = "PD-XQ-C"
-        ArryPDStr(4) = "PD-XQ-D"
-        ArryPDStr(5) = "PD-YI-A"
-        ArryPDStr(6) = "PD-YI-B"
-        ArryPDStr(7) = "PD-YQ-C"
-        ArryPDStr(8) = "PD-YQ-D"
 
         ' This first pass only validates. No channel is written until every txtPDBias box has
         ' passed, so one bad entry leaves all hardware channels unchanged.
@@ -406,10 +393,6 @@ Err_Exit:
                 End If
             End If
         Next
-
-        Dim ArryMPDStr(2) As String
-        ArryMPDStr(1) = "MPD_C(+)"
-        ArryMPDStr(2) = "MPD_A(-)"
 
         ' The value is converted with CSng, so it must pass the numeric check above first.
         bRet = ICR_CUS.SetChannelVoltage(_DAC_SET_CH.MPD, CSng(Trim(txtSetMPD.Text)))

@@ -6,7 +6,6 @@ Partial Public Class frmMain
 
     Private Sub btnSetVOA_Click(sender As System.Object, e As System.EventArgs) Handles btnSetVOA.Click
         Dim sErr As String = ""
-        Dim bErrExit As Boolean = False
         Cursor.Current = Cursors.WaitCursor
         ' Nothing is sent to the board until a P/N configuration file has been selected.
         If Not bSelectPNDone Then
@@ -36,10 +35,6 @@ Partial Public Class frmMain
             End If
         Next
 
-        Dim FunctionArrary(2) As String
-        FunctionArrary(1) = "VOA-1"
-        FunctionArrary(2) = "VOA-2"
-
         ' Row 0 is left empty. Rows 1 and 2 give channel 0 and channel 1 with their voltages.
         Dim PoweronArrary(2, 2) As String
         PoweronArrary(1, 0) = 0
@@ -57,16 +52,13 @@ Exit_Sub:
 
     Private Sub btnGetVOA_Click(sender As System.Object, e As System.EventArgs) Handles btnGetVOA.Click
         Dim sErr As String = ""
-        Dim bErrExit As Boolean = False
 
         Dim liArrayofChannelMonitor() As Integer
-        Dim lfValue As Single = 0
         Cursor.Current = Cursors.WaitCursor
         If Not bSelectPNDone Then
             sErr = "Please select ICR P/N configration file firstly."
             GoTo Exit_Sub
         End If
-        Dim sFunctionArrary(2) As String
         Dim lfResult() As Single
 
         ' Over RS232 a pause of dDelayForRS232 is taken before each board access.
@@ -148,7 +140,6 @@ Exit_Sub:
 
     Private Sub btnGetTMon_Click(sender As System.Object, e As System.EventArgs) Handles btnGetTMon.Click
         Dim sErr As String = ""
-        Dim bErrExit As Boolean = False
         Dim liBoolean As Boolean
 
         Dim lfValue As Single = 0
@@ -175,7 +166,6 @@ Exit_Sub:
 
     Private Sub btnSetTIA_Click(sender As System.Object, e As System.EventArgs) Handles btnSetTIA.Click
         Dim sErr As String = ""
-        Dim bErrExit As Boolean = False
         Dim PoweronArrary(,) As String
         Dim liBollean As Boolean
 
@@ -358,16 +348,13 @@ Exit_Sub:
 
     Private Sub btnGetTIA_Click(sender As System.Object, e As System.EventArgs) Handles btnGetTIA.Click
         Dim sErr As String = ""
-        Dim bErrExit As Boolean = False
 
         Dim liArrayofChannelMonitor() As Integer
-        Dim lfValue As Single = 0
         Cursor.Current = Cursors.WaitCursor
         If Not bSelectPNDone Then
             sErr = "Please select ICR P/N configration file firstly."
             GoTo Exit_Sub
         End If
-        Dim sFunctionArrary(4) As String
         ReDim liArrayofChannelMonitor(4)
         Dim lfResult() As Single
         ReDim lfResult(4)
@@ -387,20 +374,12 @@ Exit_Sub:
 
     Private Sub btnGetTIAVpk_Click(sender As System.Object, e As System.EventArgs) Handles btnGetTIAVpk.Click
         Dim sErr As String = ""
-        Dim bErrExit As Boolean = False
         Dim liArrayofChannelMonitor() As Integer
-        Dim lfValue As Single = 0
         Cursor.Current = Cursors.WaitCursor
         If Not bSelectPNDone Then
             sErr = "Please select ICR P/N configration file firstly."
             GoTo Exit_Sub
         End If
-        Dim sFunctionArrary(4) As String
-        sFunctionArrary(1) = "PKD-XI"
-        sFunctionArrary(2) = "PKD-XQ"
-        sFunctionArrary(3) = "PKD-YI"
-        sFunctionArrary(4) = "PKD-YQ"
-
         ReDim liArrayofChannelMonitor(4)
         Dim lfResult() As Single
         ReDim lfResult(4)
@@ -421,10 +400,8 @@ Exit_Sub:
 
     Private Sub btnSetBWC_Click(sender As System.Object, e As System.EventArgs) Handles btnSetBWC.Click
         Dim sErr As String = ""
-        Dim bErrExit As Boolean = False
         Dim PoweronArrary(,) As String
         Dim liArrayofChannelMonitor() As Integer
-        Dim lfValue As Single = 0
         ' A box that is empty or no number fails the limit check below and is reported there.
         On Error GoTo Exit_Sub
         Cursor.Current = Cursors.WaitCursor

@@ -49,7 +49,6 @@ Public Class frmSelectPN
         sPNPath = Application.StartupPath & "\ICRConfig\" & cboConfigFiles.Text & ".ini"
         If Not FN_bGetPinNameList(sPNPath, sErrorMessage) Then GoTo ErrHandler
 
-        Dim bDefault As String = CType(False, String)
         ' Every switch is first reset to "0", so the part-specific switches set next apply on top
         ' of a known state. Keep this order.
         If Not FN_bSetAllSwitch(CType(0, String), "", sErrorMessage) Then

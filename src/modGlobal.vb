@@ -142,7 +142,6 @@ Module modGlobal
 
     Public Function FN_bGetCommandList(ByVal sPath As String, Optional ByRef sErrMsg As String = "") As Boolean
         On Error GoTo L1
-        Dim bReturnValue As Boolean = False
         Dim i As Integer
         Dim sSection As String
         Dim sKey As String
@@ -294,7 +293,6 @@ ByVal lpKeyName As String, ByVal lpValue As String, ByVal lpFileName As String) 
 
     Public Function FN_bGetPinNameList(ByVal sPath As String, Optional ByRef sErrMsg As String = "") As Boolean
         On Error GoTo L1
-        Dim bReturnValue As Boolean = False
         Dim i As Integer
         Dim sSection As String
         Dim sKey As String
@@ -454,13 +452,8 @@ L1:
 
 
     Public Function FN_bSetSwitchByStr(ByVal sStr As String, Optional ByRef iReturn As String = "", Optional ByRef sErrMsg As String = "") As Boolean
-        Dim iValue As Integer = 0
-        Dim iTemp As Integer = 0
         Dim bReturnValue As Boolean = False
-        Dim rx As Regex = New Regex("\d+")
-        Dim iSwitchVlaue As Integer
         Dim bCanFindCMD As Boolean = False
-        Dim bFINISHED As Boolean = False
 
         For i = 1 To UBound(tCMD)
             ' Lookup ignores case and the first matching entry wins, so later duplicate names are
@@ -530,13 +523,8 @@ L1:
     End Function
 
     Public Function FN_bSetSwitchByArrary(ByVal sStr() As String, Optional ByRef iReturn As String = "", Optional ByRef sErrMsg As String = "") As Boolean
-        Dim iValue As Integer = 0
-        Dim iTemp As Integer = 0
         Dim bReturnValue As Boolean = False
-        Dim rx As Regex = New Regex("\d+")
-        Dim iSwitchVlaue As Integer
         Dim bCanFindCMD As Boolean = False
-        Dim bFINISHED As Boolean = False
         Dim i As Integer
         Dim j As Integer
 
@@ -619,13 +607,8 @@ L1:
     End Function
 
     Public Function FN_bSetSwitchByArraryWithRetrun(ByVal sStr() As String, ByRef iReturn() As Integer, Optional ByRef sErrMsg As String = "") As Boolean
-        Dim iValue As Integer = 0
-        Dim iTemp As Integer = 0
         Dim bReturnValue As Boolean = False
-        Dim rx As Regex = New Regex("\d+")
-        Dim iSwitchVlaue As Integer
         Dim bCanFindCMD As Boolean = False
-        Dim bFINISHED As Boolean = False
         Dim i As Integer
         Dim j As Integer
 
@@ -710,13 +693,7 @@ L1:
 
 
     Public Function FN_bSetChannelVoltageByArrary(ByVal sStr(,) As String, Optional ByRef iReturn As String = "", Optional ByRef sErrMsg As String = "") As Boolean
-        Dim iValue As Integer = 0
-        Dim iTemp As Integer = 0
         Dim bReturnValue As Boolean = False
-        Dim rx As Regex = New Regex("\d+")
-        Dim iSwitchVlaue As Integer
-        Dim bCanFindCMD As Boolean = False
-        Dim bFINISHED As Boolean = False
         Dim i As Integer
 
         ' Rows start at 1, with column 0 the channel and column 1 the voltage. Val turns
@@ -738,12 +715,7 @@ L1:
     End Function
 
     Public Function FN_bGetChannelMonitorValueByArrary(ByVal iTemp() As Integer, ByRef sigReturn() As Single, Optional ByRef sErrMsg As String = "") As Boolean
-        Dim iValue As Integer = 0
         Dim bReturnValue As Boolean = False
-        Dim rx As Regex = New Regex("\d+")
-        Dim iSwitchVlaue As Integer
-        Dim bCanFindCMD As Boolean = False
-        Dim bFINISHED As Boolean = False
         Dim i As Integer
 
         For i = 1 To UBound(iTemp)
@@ -767,7 +739,6 @@ L1:
     Public Function FN_bSetAllSwitch(ByVal iValue As String, Optional ByRef iReturn As String = "", Optional ByRef sErrMsg As String = "") As Boolean
         Dim bReturnValue As Boolean = False
         Dim iTemp As Integer = 0
-        Dim iTemp2 As Integer = 0
         Dim bFINISHED As Boolean = False
 
         ' The string is converted for this comparison, so non-numeric text raises an exception
@@ -797,7 +768,6 @@ L1:
     End Function
 
     Public Function FN_bSetSwitchForPN(Optional ByRef sErrMsg As String = "") As Boolean
-        Dim bReturnValue As Boolean = False
         Dim iTemp As Integer = 0
         Dim bFINISHED As Boolean = False
 
