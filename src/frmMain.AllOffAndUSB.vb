@@ -482,7 +482,7 @@ MyErrorHandler:
     ''' <summary>
     ''' Digits only. '.' is rejected, so only whole numbers can be typed.
     ''' </summary>
-    Private Sub CheckInpuNumtLegality(ByVal sender As System.Windows.Forms.TextBox, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub CheckInputNumLegality(ByVal sender As System.Windows.Forms.TextBox, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If e.KeyChar = Chr(Keys.Back) Then
             Exit Sub
         End If
@@ -494,7 +494,7 @@ MyErrorHandler:
         'InStr(string1,string2,compare) returns character position of string2 within string1, uses Compare arguments of binary, text or database.
 
     End Sub
-    Private Sub CheckInpuPrefixtLegality(ByVal sender As System.Windows.Forms.TextBox, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub CheckInputPrefixLegality(ByVal sender As System.Windows.Forms.TextBox, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If e.KeyChar = Chr(Keys.Back) Then
             Exit Sub
         End If

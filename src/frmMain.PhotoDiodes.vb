@@ -45,7 +45,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linklblVOA.LinkClicked
+    Private Sub linklblVOA_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linklblVOA.LinkClicked
         ' Switches to the second tab and focuses the matching input.
         TabControl1.SelectedIndex = 1
         txtSetVOAV1.Focus()

@@ -11,7 +11,7 @@ Imports PELDEVIO_ICR_CUSLib
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub TabControl1__Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.Click
+    Private Sub TabControl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.Click
         Dim ctrl1, ctrl2, ctrl3 As Control
         Dim strMsg As String = ""
         Dim bTest As Boolean = True
@@ -106,11 +106,11 @@ lbl_Failed:
 
   
     Private Sub txtItem_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtItem.KeyPress
-        CheckInpuNumtLegality(txtItem, e)
+        CheckInputNumLegality(txtItem, e)
     End Sub
 
     Private Sub txtPN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPN.KeyPress
-        CheckInpuPrefixtLegality(txtPN, e)
+        CheckInputPrefixLegality(txtPN, e)
     End Sub
 
     Private Sub CheckBox31_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox31.CheckedChanged
@@ -156,7 +156,7 @@ lbl_Failed:
         btnSetTIA_Click(sender, e)
     End Sub
 
-    Private Sub btnAllPDOn_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllPDOn.Click
+    Private Sub btnAllPDOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllPDOn.Click
         ' 4.7 V lies inside the 4.4 to 5.0 window that the tab check enforces.
         txtPDBias1.Text = 4.7
         txtPDBias2.Text = 4.7
@@ -232,7 +232,7 @@ lbl_Failed:
         Call Delay(0.5)
         ' PD bias is applied before TIA VCC, the reverse of the order shown on shutdown.
         btnPDPowerOn.BackColor = Color.Lime
-        btnAllPDOn_Click_1(sender, e)
+        btnAllPDOn_Click(sender, e)
         txtTIAV1.Text = 3.3
         txtTIAV2.Text = 3.3
         txtTIAV3.Text = 3.3

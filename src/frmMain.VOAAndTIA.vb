@@ -167,7 +167,7 @@ Exit_Sub:
     Private Sub btnSetTIA_Click(sender As System.Object, e As System.EventArgs) Handles btnSetTIA.Click
         Dim sErr As String = ""
         Dim PoweronArrary(,) As String
-        Dim liBollean As Boolean
+        Dim liBoolean As Boolean
 
         Dim sSw As String = ""
 
@@ -295,8 +295,8 @@ Exit_Sub:
             sSw = CStr(False)
         End If
         If bUseRS232 Then Delay(dDelayForRS232)
-        liBollean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_XI, CBool(sSw))
-        If Not liBollean Then
+        liBoolean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_XI, CBool(sSw))
+        If Not liBoolean Then
             sErr = "Error! ICR_CUS.SetTIApowerOnOffNew " & vbCrLf & "Please check ICR Mother Board connection!"
             GoTo Exit_Sub
         End If
@@ -308,8 +308,8 @@ Exit_Sub:
             End If
 
             If bUseRS232 Then Delay(dDelayForRS232)
-            liBollean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_XQ, CBool(sSw))
-            If Not liBollean Then
+            liBoolean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_XQ, CBool(sSw))
+            If Not liBoolean Then
                 sErr = "Error! ICR_CUS.SetTIApowerOnOffNew " & vbCrLf & "Please check ICR Mother Board connection!"
                 GoTo Exit_Sub
             End If
@@ -321,8 +321,8 @@ Exit_Sub:
             sSw = CStr(False)
         End If
         If bUseRS232 Then Delay(dDelayForRS232)
-        liBollean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_YI, CBool(sSw))
-        If Not liBollean Then
+        liBoolean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_YI, CBool(sSw))
+        If Not liBoolean Then
             sErr = "Error! ICR_CUS.SetTIApowerOnOffNew " & vbCrLf & "Please check ICR Mother Board connection!"
             GoTo Exit_Sub
         End If
@@ -334,8 +334,8 @@ Exit_Sub:
                 sSw = CStr(False)
             End If
             If bUseRS232 Then Delay(dDelayForRS232)
-            liBollean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_YQ, CBool(sSw))
-            If Not liBollean Then
+            liBoolean = ICR_CUS.SetTIApowerOnOffNew(_VOL_TIA.VCC_YQ, CBool(sSw))
+            If Not liBoolean Then
                 sErr = "Error! ICR_CUS.SetTIApowerOnOffNew " & vbCrLf & "Please check ICR Mother Board connection!"
                 GoTo Exit_Sub
             Else
@@ -425,7 +425,7 @@ Exit_Sub:
 
         ' This fills liArrayofChannelMonitor with tCMD indexes for BWH-X, BWL-X, BWH-Y and BWL-Y,
         ' in that order.
-        If Not FN_bSetSwitchByArraryWithRetrun(sFunctionArrary, liArrayofChannelMonitor, sErr) Then
+        If Not FN_bSetSwitchByArraryWithReturn(sFunctionArrary, liArrayofChannelMonitor, sErr) Then
             GoTo Exit_Sub
         End If
         If tICRFunction.bBWCBothXY = False Then

@@ -287,7 +287,7 @@ ErrHandler:
         Me.Close()
     End Sub
 
-    Private Sub dlgSelectPN_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmSelectPN_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Dim sErrorMessage As String = ""
         cboConfigFiles.Focus()

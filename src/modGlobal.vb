@@ -606,7 +606,7 @@ L1:
         Return bReturnValue
     End Function
 
-    Public Function FN_bSetSwitchByArraryWithRetrun(ByVal sStr() As String, ByRef iReturn() As Integer, Optional ByRef sErrMsg As String = "") As Boolean
+    Public Function FN_bSetSwitchByArraryWithReturn(ByVal sStr() As String, ByRef iReturn() As Integer, Optional ByRef sErrMsg As String = "") As Boolean
         Dim bReturnValue As Boolean = False
         Dim bCanFindCMD As Boolean = False
         Dim i As Integer
