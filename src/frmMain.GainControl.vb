@@ -19,19 +19,19 @@ Partial Public Class frmMain
         End If
 
         'check input setting value
-        If CDbl(Trim(txtMCX.Text)) > 3.3 Or _
-            CDbl(Trim(txtMCY.Text)) > 3.3 Or _
-            CDbl(Trim(txtVGCXI.Text)) > 3.3 Or _
-            CDbl(Trim(txtVGCXQ.Text)) > 3.3 Or _
-            CDbl(Trim(txtVGCYI.Text)) > 3.3 Or _
-            CDbl(Trim(txtVGCYQ.Text)) > 3.3 Or _
-            CDbl(Trim(txtSHDX.Text)) > 3.3 Or _
-            CDbl(Trim(txtSHDY.Text)) > 3.3 Or _
-            CDbl(Trim(txtVOAXI.Text)) > 3.3 Or _
-            CDbl(Trim(txtVOAXQ.Text)) > 3.3 Or _
-            CDbl(Trim(txtVOAYI.Text)) > 3.3 Or _
-            CDbl(Trim(txtVOAYQ.Text)) > 3.3 Then
-            sCMD = "Error! Can't set more than " & CStr(3.3) & " V , please check it."
+        If CDbl(Trim(txtMCX.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtMCY.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVGCXI.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVGCXQ.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVGCYI.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVGCYQ.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtSHDX.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtSHDY.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVOAXI.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVOAXQ.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVOAYI.Text)) > D_VgcLimit Or _
+            CDbl(Trim(txtVOAYQ.Text)) > D_VgcLimit Then
+            sCMD = "Error! Can't set more than " & CStr(D_VgcLimit) & " V , please check it."
             GoTo Set_ERROR
         End If
 
@@ -185,13 +185,13 @@ Partial Public Class frmMain
             End If
 
             'Enable X Side of GC if the value of MC-X >1.5V
-            If Val(txtMCX.Text) > 1.5 Then
+            If Val(txtMCX.Text) > D_ThresholdofTIAAGCMGCMode Then
                 If FN_bSetSwitchByArrary(New String() {Nothing, "GC-XI_Get", "GC-XQ_Get"}, "", sCMD) = False Then
                     GoTo Set_ERROR
                 End If
             End If
             'Enable Y Side of GC if the value of MC-Y >1.5V
-            If Val(txtMCY.Text) > 1.5 Then
+            If Val(txtMCY.Text) > D_ThresholdofTIAAGCMGCMode Then
                 If FN_bSetSwitchByArrary(New String() {Nothing, "GC-YI_Get", "GC-YQ_Get"}, "", sCMD) = False Then
                     GoTo Set_ERROR
                 End If
@@ -212,7 +212,7 @@ Partial Public Class frmMain
                               "Please check ICR Mother Board connection!"
                 Else
                     'Enable Y Side of GC if the value of MC-X >1.5V
-                    If Val(txtMCX.Text) > 1.5 Then
+                    If Val(txtMCX.Text) > D_ThresholdofTIAAGCMGCMode Then
                         If FN_bSetSwitchByArrary(New String() {Nothing, "GC-XI_Get", "GC-XQ_Get", "GC-YI_Get", "GC-YQ_Get"}, "", sCMD) = False Then
                             GoTo Set_ERROR
                         End If
@@ -378,7 +378,7 @@ Set_ERROR:
 
         ' Above 1.5 V the X side switches from GC set entry to VOA entry and GC readback. Below or
         ' at 1.5 V the X side reverses.
-        If Val(Trim(txtMCX.Text)) > 1.5 Then
+        If Val(Trim(txtMCX.Text)) > D_ThresholdofTIAAGCMGCMode Then
             'disbale GC-XI&GC-XQ&GC-X
             txtVGCXI.Enabled = False
             txtVGCXQ.Enabled = False
@@ -412,7 +412,7 @@ Set_ERROR:
                 txtGetVGCYI.Enabled = False
                 txtGetVGCYQ.Enabled = False
 
-                If Val(Trim(txtMCX.Text)) <= 1.5 Then
+                If Val(Trim(txtMCX.Text)) <= D_ThresholdofTIAAGCMGCMode Then
                     btnGetGC.Enabled = False
                 End If
             End If
@@ -425,7 +425,7 @@ Set_ERROR:
 
             ' Without bMCBothXY, the Get button stays enabled while MC-Y is above 1.5 V.
             If tICRFunction.bMCBothXY = False Then
-                If Val(Trim(txtMCY.Text)) <= 1.5 Then
+                If Val(Trim(txtMCY.Text)) <= D_ThresholdofTIAAGCMGCMode Then
                     btnGetGC.Enabled = False
                 End If
             End If
@@ -436,7 +436,7 @@ Set_ERROR:
 
     Private Sub txtMCY_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMCY.TextChanged
         ' Same rule for the Y side. The Get button stays enabled while MC-X is still above 1.5 V.
-        If Val(Trim(txtMCY.Text)) > 1.5 Then
+        If Val(Trim(txtMCY.Text)) > D_ThresholdofTIAAGCMGCMode Then
             'disbale GC-YI&GC-YQ&GC-X
             txtVGCYI.Enabled = False
             txtVGCYQ.Enabled = False
@@ -457,7 +457,7 @@ Set_ERROR:
             txtGetVGCYI.Enabled = False
             txtGetVGCYQ.Enabled = False
 
-            If Val(Trim(txtMCX.Text)) <= 1.5 Then
+            If Val(Trim(txtMCX.Text)) <= D_ThresholdofTIAAGCMGCMode Then
                 btnGetGC.Enabled = False
             End If
 

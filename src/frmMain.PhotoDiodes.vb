@@ -147,8 +147,8 @@ Err_Exit:
                     End If
 
 
-                    If Trim(ctl.Text) > 5.5 Then
-                        prg = "Error! Can't set more than " & 5.5 & " V , please check it."
+                    If Trim(ctl.Text) > D_VPDLimit Then
+                        prg = "Error! Can't set more than " & D_VPDLimit & " V , please check it."
                         GoTo Err_Exit
                     End If
 
@@ -157,7 +157,7 @@ Err_Exit:
                     ' to its stored dPD value, except those still holding -99, and nothing is
                     ' written. Exit Sub here skips Sub_ErrHandler.
                     If bTIAVCCPowerOn = True Then
-                        If Trim(ctl.Text) < 4.7 Then
+                        If Trim(ctl.Text) < D_PDOnVoltage Then
                             If dPD1 <> -99 Then
                                 txtPDBias1.Text = dPD1
                             End If
@@ -199,7 +199,7 @@ Err_Exit:
                     ' Same refusal when the off flag is not set, so either flag alone is enough to
                     ' block a bias below 4.7 V.
                     If bTIAVCCPowerOff = False Then
-                        If Trim(ctl.Text) < 4.7 Then
+                        If Trim(ctl.Text) < D_PDOnVoltage Then
                             If dPD1 <> -99 Then
                                 txtPDBias1.Text = dPD1
                             End If
@@ -260,7 +260,7 @@ Err_Exit:
 
                     ' bPDPowerOn started True and drops to False if any channel is set below 4.7
                     ' V. It gates the TIA buttons below.
-                    If Trim(ctl.Text) < 4.7 Then
+                    If Trim(ctl.Text) < D_PDOnVoltage Then
                         bPDPowerOn = False
                     End If
                 End If
@@ -327,7 +327,7 @@ Err_Exit:
             ' when Current exceeds 200000. For example, Volt = 2.5e11 gives Current 250000, and
             ' 250 > 200 trips.
             Current(idx + 1) = Volt(idx + 1) / 1000000
-            If Current(idx + 1) / 1000 > 200 Then
+            If Current(idx + 1) / 1000 > D_IccLimit Then
                 'Set PD Bias Voltage to Zero Volt
                 txtPDBias1.Text = 0
                 txtPDBias2.Text = 0
@@ -344,7 +344,7 @@ Err_Exit:
                 btnSetPDBias_Click(sender, e)
 
                 ' The loop keeps going after a trip, and the readings are still shown below.
-                prg = "Error! Current more than " & 200 & " mA , set voltage to 0 V ."
+                prg = "Error! Current more than " & D_IccLimit & " mA , set voltage to 0 V ."
             End If
 
 

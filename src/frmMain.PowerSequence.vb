@@ -60,7 +60,7 @@ Partial Public Class frmMain
                                 ' The window is inclusive: 3.0 and 3.5 pass, so the 3.3 V set by
                                 ' the power-on buttons sits inside it.
                                 If (Trim(ctrl2.Text) < 3.0) Then bTest = False
-                                If (Trim(ctrl2.Text) > 3.5) Then bTest = False
+                                If (Trim(ctrl2.Text) > D_VccLimit) Then bTest = False
                             End If
                         End If
                     Next
@@ -78,7 +78,7 @@ Partial Public Class frmMain
                                     GoTo lbl_Failed
                                 End If
                                 If (Trim(ctrl3.Text) < 3.0) Then bTest = False
-                                If (Trim(ctrl3.Text) > 3.5) Then bTest = False
+                                If (Trim(ctrl3.Text) > D_VccLimit) Then bTest = False
                             End If
                         End If
                     Next
@@ -149,23 +149,23 @@ lbl_Failed:
     End Sub
 
     Private Sub btnTIAON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTIAON.Click
-        txtTIAV1.Text = 3.3
-        txtTIAV2.Text = 3.3
-        txtTIAV3.Text = 3.3
-        txtTIAV4.Text = 3.3
+        txtTIAV1.Text = D_TIAVCCOnVoltage
+        txtTIAV2.Text = D_TIAVCCOnVoltage
+        txtTIAV3.Text = D_TIAVCCOnVoltage
+        txtTIAV4.Text = D_TIAVCCOnVoltage
         btnSetTIA_Click(sender, e)
     End Sub
 
     Private Sub btnAllPDOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllPDOn.Click
         ' 4.7 V lies inside the 4.4 to 5.0 window that the tab check enforces.
-        txtPDBias1.Text = 4.7
-        txtPDBias2.Text = 4.7
-        txtPDBias3.Text = 4.7
-        txtPDBias4.Text = 4.7
-        txtPDBias5.Text = 4.7
-        txtPDBias6.Text = 4.7
-        txtPDBias7.Text = 4.7
-        txtPDBias8.Text = 4.7
+        txtPDBias1.Text = D_PDOnVoltage
+        txtPDBias2.Text = D_PDOnVoltage
+        txtPDBias3.Text = D_PDOnVoltage
+        txtPDBias4.Text = D_PDOnVoltage
+        txtPDBias5.Text = D_PDOnVoltage
+        txtPDBias6.Text = D_PDOnVoltage
+        txtPDBias7.Text = D_PDOnVoltage
+        txtPDBias8.Text = D_PDOnVoltage
         btnSetPDBias_Click(sender, e)
     End Sub
 
@@ -233,10 +233,10 @@ lbl_Failed:
         ' PD bias is applied before TIA VCC, the reverse of the order shown on shutdown.
         btnPDPowerOn.BackColor = Color.Lime
         btnAllPDOn_Click(sender, e)
-        txtTIAV1.Text = 3.3
-        txtTIAV2.Text = 3.3
-        txtTIAV3.Text = 3.3
-        txtTIAV4.Text = 3.3
+        txtTIAV1.Text = D_TIAVCCOnVoltage
+        txtTIAV2.Text = D_TIAVCCOnVoltage
+        txtTIAV3.Text = D_TIAVCCOnVoltage
+        txtTIAV4.Text = D_TIAVCCOnVoltage
         btnSetTIA_Click(sender, e)
         Call Delay(0.5)
         btnTIAVCCForOn.BackColor = Color.Lime

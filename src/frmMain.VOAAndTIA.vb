@@ -27,8 +27,8 @@ Partial Public Class frmMain
                         sErr = "Error! Can't set less than 0 V , please check it."
                         GoTo Exit_Sub
                     End If
-                    If Trim(obj.Text) > 7 Then
-                        sErr = "Error! Can't set more than " & 7 & " V , please check it."
+                    If Trim(obj.Text) > D_VOALimit Then
+                        sErr = "Error! Can't set more than " & D_VOALimit & " V , please check it."
                         GoTo Exit_Sub
                     End If
                 End If
@@ -77,11 +77,11 @@ Exit_Sub:
         ' Both channels are cut, even when only one is over 100. The set boxes are zeroed first
         ' because btnSetVOA_Click reads its voltages from them. sErr is assigned after that call
         ' so this handler reports the over-current message.
-        If lfResult(1) / 10 > 100 Or lfResult(2) / 10 > 100 Then
+        If lfResult(1) / 10 > D_IVOALimit Or lfResult(2) / 10 > D_IVOALimit Then
             txtSetVOAV1.Text = 0
             txtSetVOAV2.Text = 0
             btnSetVOA_Click(sender, e)
-            sErr = "Error! Current more than " & 100 & " mA , set voltage to 0 V ."
+            sErr = "Error! Current more than " & D_IVOALimit & " mA , set voltage to 0 V ."
         End If
 
 Exit_Sub:
@@ -181,26 +181,26 @@ Exit_Sub:
 
         ' A value of 0 skips the range check; anything else must lie within [0, 3.5].
         If txtTIAV1.Text <> 0 Then
-            If Val(txtTIAV1.Text) > 3.5 Or Val(txtTIAV1.Text) < 0 Then
-                sErr = "Can't set TIA VCC out of range [0~" & 3.5 & "]. "
+            If Val(txtTIAV1.Text) > D_VccLimit Or Val(txtTIAV1.Text) < 0 Then
+                sErr = "Can't set TIA VCC out of range [0~" & D_VccLimit & "]. "
                 GoTo Exit_Sub
             End If
         End If
         If txtTIAV2.Text <> 0 Then
-            If Val(txtTIAV2.Text) > 3.5 Or Val(txtTIAV2.Text) < 0 Then
-                sErr = "Can't set TIA VCC out of range [0~" & 3.5 & "]. "
+            If Val(txtTIAV2.Text) > D_VccLimit Or Val(txtTIAV2.Text) < 0 Then
+                sErr = "Can't set TIA VCC out of range [0~" & D_VccLimit & "]. "
                 GoTo Exit_Sub
             End If
         End If
         If txtTIAV3.Text <> 0 Then
-            If Val(txtTIAV3.Text) > 3.5 Or Val(txtTIAV3.Text) < 0 Then
-                sErr = "Can't set TIA VCC out of range [0~" & 3.5 & "]. "
+            If Val(txtTIAV3.Text) > D_VccLimit Or Val(txtTIAV3.Text) < 0 Then
+                sErr = "Can't set TIA VCC out of range [0~" & D_VccLimit & "]. "
                 GoTo Exit_Sub
             End If
         End If
         If txtTIAV4.Text <> 0 Then
-            If Val(txtTIAV4.Text) > 3.5 Or Val(txtTIAV4.Text) < 0 Then
-                sErr = "Can't set TIA VCC out of range[0~" & 3.5 & "]. "
+            If Val(txtTIAV4.Text) > D_VccLimit Or Val(txtTIAV4.Text) < 0 Then
+                sErr = "Can't set TIA VCC out of range[0~" & D_VccLimit & "]. "
                 GoTo Exit_Sub
             End If
         End If
@@ -230,10 +230,10 @@ Exit_Sub:
             ' bTIAVCCPowerOn is True only when every applied channel is at least 3.3.
             ' bTIAVCCPowerOff is True only when every one is exactly 0. A mix such as
             ' 3.3/3.3/3.3/2.0 leaves both flags False.
-            If Val(txtTIAV1.Text) < 3.3 Or
-                Val(txtTIAV2.Text) < 3.3 Or
-                Val(txtTIAV3.Text) < 3.3 Or
-                Val(txtTIAV4.Text) < 3.3 Then
+            If Val(txtTIAV1.Text) < D_TIAVCCOnVoltage Or
+                Val(txtTIAV2.Text) < D_TIAVCCOnVoltage Or
+                Val(txtTIAV3.Text) < D_TIAVCCOnVoltage Or
+                Val(txtTIAV4.Text) < D_TIAVCCOnVoltage Then
                 bTIAVCCPowerOn = False
             Else
                 bTIAVCCPowerOn = True
@@ -265,8 +265,8 @@ Exit_Sub:
             PoweronArrary(2, 0) = 4
             PoweronArrary(2, 1) = Val(txtTIAV3.Text)
 
-            If Val(txtTIAV1.Text) < 3.3 Or
-                Val(txtTIAV3.Text) < 3.3 Then
+            If Val(txtTIAV1.Text) < D_TIAVCCOnVoltage Or
+                Val(txtTIAV3.Text) < D_TIAVCCOnVoltage Then
                 bTIAVCCPowerOn = False
             Else
                 bTIAVCCPowerOn = True

@@ -51,7 +51,7 @@ Public Class frmSelectPN
 
         ' Every switch is first reset to "0", so the part-specific switches set next apply on top
         ' of a known state. Keep this order.
-        If Not FN_bSetAllSwitch(CType(0, String), "", sErrorMessage) Then
+        If Not FN_bSetAllSwitch("0", "", sErrorMessage) Then
             sErrorMessage = "Error. FN_bSetAllSwitch." & sErrorMessage
             GoTo ErrHandler
         End If
@@ -123,10 +123,10 @@ Public Class frmSelectPN
                     .lblBWC1.Text = "BWH-XY" : .lblBWC2.Text = "BWL-XY"
                     .lblBWC3.Visible = False : .lblBWC4.Visible = False : .txtBWC3.Visible = False : .txtBWC4.Visible = False
                 End If
-                .txtBWC1.Text = CType(0, String)
-                .txtBWC2.Text = CType(0, String)
-                .txtBWC3.Text = CType(0, String)
-                .txtBWC4.Text = CType(0, String)
+                .txtBWC1.Text = "0"
+                .txtBWC2.Text = "0"
+                .txtBWC3.Text = "0"
+                .txtBWC4.Text = "0"
             Else
                 ' Without BWC, the labels go back to the separate layout. The blank texts are
                 ' replaced with 0 by the reset block further down.
@@ -151,18 +151,18 @@ Public Class frmSelectPN
             If tICRFunction.bSHD Then
                 If tICRFunction.bSHDBothXY = False Then
                     .txtSHDX.Enabled = True : .txtSHDY.Enabled = True : .txtSHDX.Visible = True : .txtSHDY.Visible = True : .lblSHDX.Visible = True : .lblSHDY.Visible = True : .lblSHDX.Text = "SHD-X" : .lblSHDY.Text = "SHD-Y"
-                    .txtSHDX.Text = CType(0, String) : .txtSHDY.Text = CType(0, String)
+                    .txtSHDX.Text = "0" : .txtSHDY.Text = "0"
                 Else
                     ' With bSHDBothXY, only the X box is used and its label reads "SHD".
                     .txtSHDX.Enabled = True : .txtSHDY.Enabled = False : .txtSHDY.Visible = False : .lblSHDX.Visible = True : .lblSHDY.Visible = False : .lblSHDX.Text = "SHD"
-                    .txtSHDX.Text = CType(0, String)
+                    .txtSHDX.Text = "0"
                 End If
             Else
                 .txtSHDX.Enabled = False : .txtSHDY.Enabled = False
             End If
 
-            .txtMCX.Text = CType(0, String)
-            .txtMCY.Text = CType(0, String)
+            .txtMCX.Text = "0"
+            .txtMCY.Text = "0"
             ' The VOA set boxes are disabled for every part, whatever the feature flags say.
             .txtVOAXI.Enabled = False : .txtVOAXQ.Enabled = False : .txtVOAYI.Enabled = False : .txtVOAYQ.Enabled = False
 
@@ -196,14 +196,14 @@ Public Class frmSelectPN
             End If
 
 
-            .txtPDBias1.Text = CType(4.7, String) : .txtPDBias2.Text = CType(4.7, String) : .txtPDBias3.Text = CType(4.7, String) : .txtPDBias4.Text = CType(4.7, String) : .txtPDBias5.Text = CType(4.7, String) : .txtPDBias6.Text = CType(4.7, String) : .txtPDBias7.Text = CType(4.7, String) : .txtPDBias8.Text = CType(4.7, String)
-            .txtSetTMon.Text = CType(3, String) : .txtSetMPD.Text = CType(4.7, String)
-            .txtSetVOAV1.Text = CType(0, String) : .txtSetVOAV2.Text = CType(0, String) : .txtBWC1.Text = CType(0, String) : .txtBWC2.Text = CType(0, String) : .txtBWC3.Text = CType(0, String) : .txtBWC4.Text = CType(0, String)
-            .txtPD1.Text = CType(0, String) : .txtPD2.Text = CType(0, String) : .txtPD3.Text = CType(0, String) : .txtPD4.Text = CType(0, String) : .txtPD5.Text = CType(0, String) : .txtPD6.Text = CType(0, String) : .txtPD7.Text = CType(0, String) : .txtPD8.Text = CType(0, String)
-            .txtSetVOAV1.Text = CType(0, String) : .txtSetVOAV2.Text = CType(0, String) : .txtGetVOAC1.Text = CType(0, String) : .txtGetVOAC2.Text = CType(0, String) : .txtTIAV1.Text = CType(3.3, String) : .txtTIAV2.Text = CType(3.3, String) : .txtTIAV3.Text = CType(3.3, String) : .txtTIAV4.Text = CType(3.3, String)
-            .txtGetMPD.Text = CType(0, String) : .txtGetTMon.Text = CType(0, String) : .txtPDBID.Text = CType(0, String) : .txtGetVGCXI.Text = CType(0, String) : .txtGetVGCXQ.Text = CType(0, String) : .txtGetVGCYI.Text = CType(0, String) : .txtGetVGCYQ.Text = CType(0, String) 'Aug28
-            .txtPKD1.Text = CType(0, String) : .txtPKD2.Text = CType(0, String) : .txtPKD3.Text = CType(0, String) : .txtPKD4.Text = CType(0, String)
-            .txtTIAC1.Text = CType(0, String) : .txtTIAC2.Text = CType(0, String) : .txtTIAC3.Text = CType(0, String) : .txtTIAC4.Text = CType(0, String) 'Nov15
+            .txtPDBias1.Text = D_PDOnVoltage : .txtPDBias2.Text = D_PDOnVoltage : .txtPDBias3.Text = D_PDOnVoltage : .txtPDBias4.Text = D_PDOnVoltage : .txtPDBias5.Text = D_PDOnVoltage : .txtPDBias6.Text = D_PDOnVoltage : .txtPDBias7.Text = D_PDOnVoltage : .txtPDBias8.Text = D_PDOnVoltage
+            .txtSetTMon.Text = "3" : .txtSetMPD.Text = "4.7"
+            .txtSetVOAV1.Text = "0" : .txtSetVOAV2.Text = "0" : .txtBWC1.Text = "0" : .txtBWC2.Text = "0" : .txtBWC3.Text = "0" : .txtBWC4.Text = "0"
+            .txtPD1.Text = "0" : .txtPD2.Text = "0" : .txtPD3.Text = "0" : .txtPD4.Text = "0" : .txtPD5.Text = "0" : .txtPD6.Text = "0" : .txtPD7.Text = "0" : .txtPD8.Text = "0"
+            .txtSetVOAV1.Text = "0" : .txtSetVOAV2.Text = "0" : .txtGetVOAC1.Text = "0" : .txtGetVOAC2.Text = "0" : .txtTIAV1.Text = D_TIAVCCOnVoltage : .txtTIAV2.Text = D_TIAVCCOnVoltage : .txtTIAV3.Text = D_TIAVCCOnVoltage : .txtTIAV4.Text = D_TIAVCCOnVoltage
+            .txtGetMPD.Text = "0" : .txtGetTMon.Text = "0" : .txtPDBID.Text = "0" : .txtGetVGCXI.Text = "0" : .txtGetVGCXQ.Text = "0" : .txtGetVGCYI.Text = "0" : .txtGetVGCYQ.Text = "0" 'Aug28
+            .txtPKD1.Text = "0" : .txtPKD2.Text = "0" : .txtPKD3.Text = "0" : .txtPKD4.Text = "0"
+            .txtTIAC1.Text = "0" : .txtTIAC2.Text = "0" : .txtTIAC3.Text = "0" : .txtTIAC4.Text = "0" 'Nov15
             ' The PD check boxes are checked here but stay hidden from the start of this handler.
             .chkPD1.Checked = True : .chkPD2.Checked = True : .chkPD3.Checked = True : .chkPD4.Checked = True : .chkPD5.Checked = True : .chkPD6.Checked = True : .chkPD7.Checked = True : .chkPD8.Checked = True 'Nov15
             .btnTIAON.Enabled = False : .btnSetTIA.Enabled = False
@@ -244,8 +244,8 @@ Public Class frmSelectPN
 
             ' Rows 1 and 2 each pair a channel in column 0 with a voltage in column 1: channel 0
             ' to 0 and channel 1 to 0. Row 0 and column 2 stay Nothing.
-            setValue(1, 0) = CType(0, String) : setValue(1, 1) = CType(0, String)
-            setValue(2, 0) = CType(1, String) : setValue(2, 1) = CType(0, String)
+            setValue(1, 0) = "0" : setValue(1, 1) = "0"
+            setValue(2, 0) = "1" : setValue(2, 1) = "0"
             If Not FN_bSetChannelVoltageByArrary(setValue, "", sErrorMessage) Then GoTo ErrHandler
         End If
 
